@@ -334,6 +334,27 @@ Partial Friend Class frmController
         frmScoreboard.AddPenaltyWithDefaultTimeVisitor()
     End Sub
 
+    Private Sub btnEditPenaltyHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditPenaltyHome.Click
+        ' The selected penalty's remaining time goes into tsPenaltyEditTime; Save writes it back.
+        frmScoreboard.PenaltyEditSelected(True)
+    End Sub
+
+    Private Sub btnEditPenaltyVisitor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditPenaltyVisitor.Click
+        frmScoreboard.PenaltyEditSelected(False)
+    End Sub
+
+    Private Sub btnPenaltyEditSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPenaltyEditSave.Click
+        frmScoreboard.PenaltyEditSave()
+    End Sub
+
+    Private Sub btnDeletePenaltyHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeletePenaltyHome.Click
+        frmScoreboard.PenaltyDeleteSelected(True)
+    End Sub
+
+    Private Sub btnDeletePenaltyVisitor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeletePenaltyVisitor.Click
+        frmScoreboard.PenaltyDeleteSelected(False)
+    End Sub
+
     Private Sub btnFoulsHomePlus1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFoulsHomePlus1.Click
         frmScoreboard.FoulsHomePlus1()
     End Sub

@@ -1,0 +1,60 @@
+Namespace Options
+
+    ''' <summary>
+    ''' Shared base of the select controls: a caption label naming the option plus the input
+    ''' controls of the derived class, which places them all in ArrangeControls.
+    ''' </summary>
+    Public MustInherit Class SelectBase
+        Inherits UserControl
+
+        ''' <summary>The label that names the option.</summary>
+        Protected ReadOnly Caption As New Label With {.AutoSize = False, .TextAlign = ContentAlignment.MiddleLeft}
+        Private m_Scaling As Boolean
+
+        Protected Sub New()
+            ' The options pages lay the selects over their own background.
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
+            Controls.Add(Caption)
+        End Sub
+
+        ''' <summary>
+        ''' Places the caption and the inputs. Called on every resize and whenever a property that
+        ''' changes the layout is set.
+        ''' </summary>
+        Protected MustOverride Sub ArrangeControls()
+
+        Protected Overrides Sub OnResize(ByVal e As EventArgs)
+            MyBase.OnResize(e)
+            If Not m_Scaling Then ArrangeControls()
+        End Sub
+
+        ''' <summary>
+        ''' When the form autoscales, the framework scales the children after this control, so they
+        ''' must not be re-arranged for the new size in between (they would be scaled twice).
+        ''' </summary>
+        Protected Overrides Sub ScaleControl(ByVal factor As SizeF, ByVal specified As BoundsSpecified)
+            m_Scaling = True
+            MyBase.ScaleControl(factor, specified)
+            m_Scaling = False
+        End Sub
+
+        ''' <summary>Height of a caption that sits above the inputs.</summary>
+        Protected ReadOnly Property CaptionHeight() As Integer
+            Get
+                Return Caption.Font.Height + 2
+            End Get
+        End Property
+
+        ''' <summary>Puts Input at X with the given width, centred vertically in Top..Top+RowHeight.</summary>
+        Protected Shared Sub PlaceInRow(ByVal Input As Control, ByVal X As Integer, ByVal Width As Integer, ByVal Top As Integer, ByVal RowHeight As Integer)
+            Input.SetBounds(X, Top + Math.Max(0, (RowHeight - Input.Height) \ 2), Math.Max(0, Width), Input.Height)
+        End Sub
+
+        ''' <summary>A button that keeps the normal button colour on a transparent select.</summary>
+        Protected Shared Function NewButton() As Button
+            Return New Button With {.BackColor = SystemColors.Control, .UseVisualStyleBackColor = True}
+        End Function
+
+    End Class
+
+End Namespace
