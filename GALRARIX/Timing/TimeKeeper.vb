@@ -89,14 +89,6 @@ Namespace Timing
             m_Watch.Reset()
         End Sub
 
-        Public Sub StartStop()
-            If Running Then
-                [Stop]()
-            Else
-                Start()
-            End If
-        End Sub
-
         ''' <summary>Stops the clock and sets it to the start of the period.</summary>
         Public Sub Reset()
             m_Watch.Reset()
