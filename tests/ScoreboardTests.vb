@@ -216,7 +216,7 @@ Public Class ScoreboardTests
     Public Sub HelpTellsTheConfiguredKeys()
         Dim oBoard = NewBoard(Sub() SBOptions.Key("Horn") = Keys.F9)
         Dim sCaption As String = ""
-        WhenDialogShows(Sub(oDialog)
+        WhenDialogShows(Of Form)(Sub(oDialog)
                             sCaption = oDialog.Text
                             oDialog.DialogResult = DialogResult.OK
                         End Sub)

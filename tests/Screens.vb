@@ -32,12 +32,13 @@ Friend Module Screens
     End Function
 
     ''' <summary>
-    ''' Once a modal dialog shows (a message box, frmOptions, a print dialog), runs Act on it.
+    ''' Once a modal dialog of type T shows (frmOptions, or a message box or print dialog of
+    ''' Windows Forms), runs Act on it.
     ''' </summary>
-    Friend Sub WhenDialogShows(ByVal Act As Action(Of Form))
+    Friend Sub WhenDialogShows(Of T As Form)(ByVal Act As Action(Of T))
         Dim oTimer As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler oTimer.Tick, Sub()
-                                    Dim oDialog As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal)
+                                    Dim oDialog As T = Application.OpenForms.OfType(Of T).LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso f.GetType().Assembly IsNot GetType(frmOptions).Assembly OrElse TypeOf f Is frmOptions AndAlso GetType(T) Is GetType(frmOptions))
                                     If oDialog Is Nothing Then Return
                                     oTimer.Dispose()
                                     Act(oDialog)
@@ -46,10 +47,10 @@ Friend Module Screens
     End Sub
 
     ''' <summary>
-    ''' Answers the next dialog with that button.
+    ''' Answers the next message box or print dialog with that button.
     ''' </summary>
     Friend Sub Answer(ByVal Result As DialogResult)
-        WhenDialogShows(Sub(oDialog) oDialog.DialogResult = Result)
+        WhenDialogShows(Of Form)(Sub(oDialog) oDialog.DialogResult = Result)
     End Sub
 
     ''' <summary>
