@@ -2,12 +2,10 @@ Namespace Options
 
     ''' <summary>Chooses whether the clock counts down or up: a caption and a "Down"/"Up" list.</summary>
     Public Class ClockDirectionSelect
-        Inherits SelectBase
+        Inherits RowSelect
 
         Private WithEvents m_Box As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
         Private m_Setting As Timing.TimeKeeper.CountDirectionEnum = Timing.TimeKeeper.CountDirectionEnum.Down
-        Private m_LabelWidth As Integer = 100
-        Private m_BoxWidth As Integer = 70
 
         ''' <summary>Raised when the user has chosen another direction.</summary>
         Public Event ClockDirectionChanged(ByRef sender As ClockDirectionSelect, ByVal NewSetting As Timing.TimeKeeper.CountDirectionEnum)
@@ -15,7 +13,7 @@ Namespace Options
         Public Sub New()
             m_Box.Items.AddRange(New Object() {"Down", "Up"})
             m_Box.SelectedIndex = 0
-            Controls.Add(m_Box)
+            AddInput(m_Box)
         End Sub
 
         Public Property ClockDirectionSetting() As Timing.TimeKeeper.CountDirectionEnum
@@ -36,31 +34,6 @@ Namespace Options
                 Caption.Text = Value
             End Set
         End Property
-
-        Public Property LabelWidth() As Integer
-            Get
-                Return m_LabelWidth
-            End Get
-            Set(ByVal Value As Integer)
-                m_LabelWidth = Value
-                ArrangeControls()
-            End Set
-        End Property
-
-        Public Property BoxWidth() As Integer
-            Get
-                Return m_BoxWidth
-            End Get
-            Set(ByVal Value As Integer)
-                m_BoxWidth = Value
-                ArrangeControls()
-            End Set
-        End Property
-
-        Protected Overrides Sub ArrangeControls()
-            Caption.SetBounds(0, 0, m_LabelWidth, Height)
-            PlaceInRow(m_Box, m_LabelWidth, m_BoxWidth, 0, Height)
-        End Sub
 
         Private Sub m_Box_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles m_Box.SelectedIndexChanged
             Dim NewSetting As Timing.TimeKeeper.CountDirectionEnum = If(m_Box.SelectedIndex = 1, Timing.TimeKeeper.CountDirectionEnum.Up, Timing.TimeKeeper.CountDirectionEnum.Down)

@@ -5,21 +5,19 @@ Namespace Options
     ''' (any key, arrows and F-keys included) becomes KeyCode.
     ''' </summary>
     Public Class KeySelect
-        Inherits SelectBase
+        Inherits RowSelect
 
         Private WithEvents m_Box As New TextBox With {.ReadOnly = True, .BackColor = SystemColors.Window, .ShortcutsEnabled = False}
         Private ReadOnly m_Tip As New ToolTip
         Private m_KeyCode As Keys = Keys.None
         Private m_KeyName As String = ""
-        Private m_LabelWidth As Integer = 150
-        Private m_BoxWidth As Integer = 100
         Private m_Waiting As Boolean
 
         ''' <summary>Raised when the user has pressed a new key for the action.</summary>
         Public Event KeyCodeChanged(ByRef sender As KeySelect, ByVal NewKeyCode As Keys)
 
         Public Sub New()
-            Controls.Add(m_Box)
+            AddInput(m_Box)
             ShowKey()
         End Sub
 
@@ -53,33 +51,8 @@ Namespace Options
             End Set
         End Property
 
-        Public Property LabelWidth() As Integer
-            Get
-                Return m_LabelWidth
-            End Get
-            Set(ByVal Value As Integer)
-                m_LabelWidth = Value
-                ArrangeControls()
-            End Set
-        End Property
-
-        Public Property BoxWidth() As Integer
-            Get
-                Return m_BoxWidth
-            End Get
-            Set(ByVal Value As Integer)
-                m_BoxWidth = Value
-                ArrangeControls()
-            End Set
-        End Property
-
         ''' <summary>Colour of the box while it waits for a key.</summary>
         Public Property BackColorActive() As Color = Color.Yellow
-
-        Protected Overrides Sub ArrangeControls()
-            Caption.SetBounds(0, 0, m_LabelWidth, Height)
-            PlaceInRow(m_Box, m_LabelWidth, m_BoxWidth, 0, Height)
-        End Sub
 
         ''' <summary>While waiting, takes every key before focus moving or shortcuts can.</summary>
         Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean

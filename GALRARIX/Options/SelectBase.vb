@@ -57,4 +57,47 @@ Namespace Options
 
     End Class
 
+    ''' <summary>
+    ''' A select laid out in one row: the caption of LabelWidth, then the input box of BoxWidth.
+    ''' </summary>
+    Public MustInherit Class RowSelect
+        Inherits SelectBase
+
+        Private m_Input As Control
+        Private m_LabelWidth As Integer = 100
+        Private m_BoxWidth As Integer = 100
+
+        ''' <summary>Adds the input box, which the derived class creates.</summary>
+        Protected Sub AddInput(ByVal Input As Control)
+            m_Input = Input
+            Controls.Add(Input)
+        End Sub
+
+        Public Property LabelWidth() As Integer
+            Get
+                Return m_LabelWidth
+            End Get
+            Set(ByVal Value As Integer)
+                m_LabelWidth = Value
+                ArrangeControls()
+            End Set
+        End Property
+
+        Public Property BoxWidth() As Integer
+            Get
+                Return m_BoxWidth
+            End Get
+            Set(ByVal Value As Integer)
+                m_BoxWidth = Value
+                ArrangeControls()
+            End Set
+        End Property
+
+        Protected Overrides Sub ArrangeControls()
+            Caption.SetBounds(0, 0, m_LabelWidth, Height)
+            PlaceInRow(m_Input, m_LabelWidth, m_BoxWidth, 0, Height)
+        End Sub
+
+    End Class
+
 End Namespace

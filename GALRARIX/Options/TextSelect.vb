@@ -7,14 +7,12 @@ Namespace Options
     ''' whenever the box's text changes.
     ''' </summary>
     Public Class TextSelect
-        Inherits SelectBase
+        Inherits RowSelect
 
         Private WithEvents m_Box As New TextBox
-        Private m_LabelWidth As Integer = 100
-        Private m_BoxWidth As Integer = 100
 
         Public Sub New()
-            Controls.Add(m_Box)
+            AddInput(m_Box)
         End Sub
 
         <Browsable(True), EditorBrowsable(EditorBrowsableState.Always), DesignerSerializationVisibility(DesignerSerializationVisibility.Visible)>
@@ -33,26 +31,6 @@ Namespace Options
             End Get
             Set(ByVal Value As String)
                 Caption.Text = Value
-            End Set
-        End Property
-
-        Public Property LabelWidth() As Integer
-            Get
-                Return m_LabelWidth
-            End Get
-            Set(ByVal Value As Integer)
-                m_LabelWidth = Value
-                ArrangeControls()
-            End Set
-        End Property
-
-        Public Property BoxWidth() As Integer
-            Get
-                Return m_BoxWidth
-            End Get
-            Set(ByVal Value As Integer)
-                m_BoxWidth = Value
-                ArrangeControls()
             End Set
         End Property
 
@@ -82,11 +60,6 @@ Namespace Options
                 m_Box.SelectionLength = Value
             End Set
         End Property
-
-        Protected Overrides Sub ArrangeControls()
-            Caption.SetBounds(0, 0, m_LabelWidth, Height)
-            PlaceInRow(m_Box, m_LabelWidth, m_BoxWidth, 0, Height)
-        End Sub
 
         Private Sub m_Box_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles m_Box.TextChanged
             OnTextChanged(e)
