@@ -87,7 +87,7 @@ Module modScoreboard
 
             'Sounds
             For Each sName As String In New String() {"Buzzer", "Horn", "EndOfPeriod", "StartOfTimeOut", "TimeOutTimeRemaining", "EndOfTimeOut"}
-                .SoundDefault(sName) = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sounds", sName & ".wav")
+                .SoundDefault(sName) = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(modScoreboard).Assembly.Location), "Sounds", sName & ".wav")
             Next
 
             'Text

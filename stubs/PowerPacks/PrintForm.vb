@@ -5,16 +5,12 @@ Imports System.Drawing.Printing
 
 Namespace Microsoft.VisualBasic.PowerPacks.Printing
 
-    ''' <summary>Prints a form's client area or whole window, scaled to fit the page's margins.</summary>
+    ''' <summary>Prints a form's client area, scaled to fit the page's margins.</summary>
     Public Class PrintForm
         Inherits Component
 
-        ''' <summary>The CompatibleMode options copy the picture from the screen instead of drawing the form.</summary>
         Public Enum PrintOption
             ClientAreaOnly
-            FullWindow
-            CompatibleModeClientAreaOnly
-            CompatibleModeFullWindow
         End Enum
 
         Private m_PrinterSettings As PrinterSettings
@@ -26,7 +22,6 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
             Container.Add(Me)
         End Sub
 
-        ''' <summary>The form Print() prints.</summary>
         Public Property Form As Form
         Public Property DocumentName As String = "document"
         ''' <summary>PrintToPrinter, or PrintToFile (to PrintFileName).</summary>
@@ -44,22 +39,12 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
             End Set
         End Property
 
-        ''' <summary>Prints the client area of Form.</summary>
-        Public Sub Print()
-            Print(Form, PrintOption.ClientAreaOnly)
-        End Sub
-
         Public Sub Print(ByVal PrintForm As Form, ByVal PrintOption As PrintOption)
-            Dim full As Boolean = (PrintOption = PrintOption.FullWindow OrElse PrintOption = PrintOption.CompatibleModeFullWindow)
-            ' The area to print, in screen coordinates.
-            Dim area As Rectangle = If(full, PrintForm.Bounds, New Rectangle(PrintForm.PointToScreen(Point.Empty), PrintForm.ClientSize))
-            Using image As New Bitmap(Math.Max(1, area.Width), Math.Max(1, area.Height))
+            Using image As New Bitmap(Math.Max(1, PrintForm.ClientSize.Width), Math.Max(1, PrintForm.ClientSize.Height))
                 Using g As Graphics = Graphics.FromImage(image)
-                    If PrintOption = PrintOption.CompatibleModeClientAreaOnly OrElse PrintOption = PrintOption.CompatibleModeFullWindow Then
-                        g.CopyFromScreen(area.Location, Point.Empty, area.Size)
-                    Else
-                        DrawControl(PrintForm, g, New Point(PrintForm.Left - area.X, PrintForm.Top - area.Y))
-                    End If
+                    ' The form's window sits up and left of its client area by the borders and caption.
+                    Dim client As Point = PrintForm.PointToScreen(Point.Empty)
+                    DrawControl(PrintForm, g, New Point(PrintForm.Left - client.X, PrintForm.Top - client.Y))
                 End Using
                 PrintImage(image)
             End Using
