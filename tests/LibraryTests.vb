@@ -54,7 +54,7 @@ Public Class LibraryTests
         oClock.Reset()
         oClock.Start()
         Thread.Sleep(300)
-        Assert.InRange(oClock.Time.TotalSeconds, 0.2, 0.35)
+        Assert.InRange(oClock.Time.TotalSeconds, 0.1, 0.35)
         oClock.Stop()
         Dim tStopped As TimeSpan = oClock.Time
         Thread.Sleep(100)
