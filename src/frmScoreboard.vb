@@ -167,11 +167,9 @@ Partial Friend Class frmScoreboard
         If bAtStart Then hPeriodTime.Reset()
         ShowPeriodTime()
 
-        If tasTeamNames IsNot Nothing Then
-            tasTeamNames.RefreshFont()
-            tasPenaltyIndicators.RefreshFont()
-            tasPeriod.RefreshFont()
-        End If
+        tasTeamNames.RefreshFont()
+        tasPenaltyIndicators.RefreshFont()
+        tasPeriod.RefreshFont()
 
     End Sub
 
@@ -337,7 +335,7 @@ Partial Friend Class frmScoreboard
     ''' Minutes and seconds. A clock counting down shows a started second, so that it reads 0:00
     ''' only when it has run out.
     ''' </summary>
-    Friend Shared Function FormatTime(ByVal tsTime As TimeSpan, ByVal bRoundUp As Boolean) As String
+    Private Shared Function FormatTime(ByVal tsTime As TimeSpan, ByVal bRoundUp As Boolean) As String
         Dim lSeconds As Long = CLng(If(bRoundUp, Math.Ceiling(tsTime.TotalSeconds), Math.Floor(tsTime.TotalSeconds)))
         Return (lSeconds \ 60) & ":" & (lSeconds Mod 60).ToString("00")
     End Function

@@ -41,7 +41,7 @@ Namespace Common
 
                 If TypeOf oControl Is ShapeContainer Then
                     For Each oShape As Shape In CType(oControl, ShapeContainer).Shapes
-                        m_Shapes(oShape) = New Recorded With {.Bounds = New Rectangle(oShape.Location, oShape.Size), .Size = oShape.BorderWidth}
+                        m_Shapes(oShape) = New Recorded With {.Bounds = oShape.Bounds, .Size = oShape.BorderWidth}
                     Next
                 End If
                 RecordChildren(oControl)
