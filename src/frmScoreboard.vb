@@ -37,7 +37,8 @@ Partial Friend Class frmScoreboard
     Private tasPeriod As MD.Common.TextAutoSize
 
     ''' <summary>
-    ''' Each key option with what the help tells of it and what it does.
+    ''' Each key option with what the help tells of it and what it does. Clear works on the
+    ''' highlight of the screen that sent the key, in KeyDown.
     ''' </summary>
     Private ReadOnly m_oKeyActions As New List(Of Tuple(Of String, String, Action)) From {
         Tuple.Create("StartStopAllClocks", "Start/stop all clocks", New Action(AddressOf AllClocksStartStop)),
@@ -51,7 +52,7 @@ Partial Friend Class frmScoreboard
         Tuple.Create("VisitorScorePlus1", "Visitor score +1", New Action(AddressOf ScoreVisitorPlus1)),
         Tuple.Create("PeriodPlus1", "Period +1", New Action(AddressOf PeriodPlus1)),
         Tuple.Create("NewGame", "New game", New Action(AddressOf NewGameWithPrompt)),
-        Tuple.Create("Clear", "Clear the goal lights", New Action(AddressOf GoalNone)),
+        Tuple.Create(Of String, String, Action)("Clear", "Clear the selected number", Nothing),
         Tuple.Create("NoGoal", "No goal", New Action(AddressOf GoalNone)),
         Tuple.Create("TimeOut", "Timeout", New Action(AddressOf TimeOutPressed))}
 
@@ -546,6 +547,8 @@ Partial Friend Class frmScoreboard
                 MoveHighlight(CType(sender, Form), If(e.KeyCode = Keys.Left, -1, 1))
             Case Keys.Up, Keys.Down
                 ChangeHighlighted(CType(sender, Form), If(e.KeyCode = Keys.Up, 1, -1))
+            Case SBOptions.Key("Clear")
+                ClearHighlighted(CType(sender, Form))
             Case Else
                 Dim oAction = m_oKeyActions.FirstOrDefault(Function(k) SBOptions.Key(k.Item1) = e.KeyCode)
                 If oAction Is Nothing Then Return
@@ -590,6 +593,14 @@ Partial Friend Class frmScoreboard
             If iIndex < oList.Count Then oList(iIndex).Time += TimeSpan.FromSeconds(iStep)
             ShowPenalties()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Sets the highlighted number to 0. A highlighted time stays as it is.
+    ''' </summary>
+    Private Sub ClearHighlighted(ByVal oScreen As Form)
+        Dim oNumber = TryCast(CType(oScreen.Controls("MyHighlight"), MD.Common.Highlight).Element, MD.LED.LEDNumber)
+        If oNumber IsNot Nothing Then AddToNumber(oNumber, -oNumber.Value)
     End Sub
 
     Private Sub HighlightElement_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) _

@@ -71,6 +71,8 @@ Public Class ControllerTests
         Assert.Same(oControl.lednScoreHome, oControl.MyHighlight.Element)
         Press(oControl, Keys.Up)
         Assert.Equal({1L, 1L}, {Board.lednScoreHome.Value, oControl.lednScoreHome.Value})
+        Press(oControl, SBOptions.Key("Clear"))
+        Assert.Equal({0L, 0L}, {Board.lednScoreHome.Value, oControl.lednScoreHome.Value})
         Press(oControl, SBOptions.Key("PeriodPlus1"))
         Assert.Equal(2L, Board.lednPeriod.Value)
         oControl.btnOptions.Focus()

@@ -107,7 +107,7 @@ Public Class ScoreboardTests
         Assert.Equal({True, True, False, False}, {oBoard.shpGoalHome.Visible, oBoard.lblGoalHome.Visible, oBoard.shpGoalVisitor.Visible, oBoard.lblGoalVisitor.Visible})
         oBoard.GoalRight()
         Assert.Equal({False, False, True, True}, {oBoard.shpGoalHome.Visible, oBoard.lblGoalHome.Visible, oBoard.shpGoalVisitor.Visible, oBoard.lblGoalVisitor.Visible})
-        Press(oBoard, SBOptions.Key("Clear"))
+        Press(oBoard, SBOptions.Key("NoGoal"))
         Assert.False(oBoard.shpGoalVisitor.Visible Or oBoard.lblGoalVisitor.Visible)
     End Sub
 
