@@ -171,10 +171,9 @@ Partial Friend Class frmController
             MyHighlight.SelectedElement(Nothing, False)
 
             'tasTeamNames does not exist when this event is fired for the first time
-            'for some reason. TasTeamNames better not be refreshed, because the solid
-            'orange box is changed to an outline box. Even if MyHighlight.SelectedElement
-            'is called. The that makes it look best is the solid box that is shown
-            'by frmScoreboard
+            'for some reason. The team names are refreshed with the rest so that a long
+            'name still fits; the fonts do not change the highlight box, which stays the
+            'outline box that HighlightElement_Enter asks for (the solid box is frmScoreboard's)
             If IsNothing(tasTeamNames) = False Then
                 ' All seven TextAutoSize groups are assigned together in Load, so the check on
                 ' tasTeamNames covers the others as well.
