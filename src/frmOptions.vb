@@ -216,7 +216,7 @@ Friend Class frmOptions
 
         'Set the local PageOptionStore
         'Home Team Text
-        PageOptionStore.Text("TeamNameHome") = CStr(tsTeamNameHome.Text)
+        PageOptionStore.Text("TeamNameHome") = tsTeamNameHome.Text
 
     End Sub
 
@@ -224,7 +224,7 @@ Friend Class frmOptions
 
         'Set the local PageOptionStore
         'Visitor Team Text
-        PageOptionStore.Text("TeamNameVisitor") = CStr(tsTeamNameVisitor.Text)
+        PageOptionStore.Text("TeamNameVisitor") = tsTeamNameVisitor.Text
 
     End Sub
 
