@@ -44,7 +44,7 @@ Module modScoreboard
     ''' </summary>
     Friend Sub SetDefaultOptions(ByVal Store As GALRARIX.Options.OptionStore)
 
-        Dim cOrange As Color = Color.FromArgb(255, 128, 0)
+        Dim oOrange As Color = Color.FromArgb(255, 128, 0)
 
         With Store
             'Keys
@@ -67,7 +67,7 @@ Module modScoreboard
             .ColorDefault("FormBackground") = Color.FromArgb(64, 64, 64)
             .ColorDefault("NumberBackground") = Color.Black
             .ColorDefault("Period") = Color.FromArgb(0, 192, 0)
-            .ColorDefault("Scores") = cOrange
+            .ColorDefault("Scores") = oOrange
             .ColorDefault("Fouls") = Color.Yellow
             .ColorDefault("HomeTeam") = Color.White
             .ColorDefault("VisitorTeam") = Color.White
@@ -75,8 +75,8 @@ Module modScoreboard
             .ColorDefault("Text") = Color.White
             .ColorDefault("Borders") = Color.White
             .ColorDefault("PeriodTime") = Color.Red
-            .ColorDefault("PenaltyLights") = cOrange
-            .ColorDefault("SelectedElement") = cOrange
+            .ColorDefault("PenaltyLights") = oOrange
+            .ColorDefault("SelectedElement") = oOrange
             .TextDefault("SelectedThickness") = "3"
 
             'Teams
