@@ -201,7 +201,7 @@ Namespace Options
         ''' keys and enums as integers, colours as ToArgb, times as ticks, the rest as is.
         ''' </summary>
         Public Sub SaveToRegistry(ByVal AppName As String)
-            Using Key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\" & AppName & "\Options")
+            Using RegKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\" & AppName & "\Options")
                 For Each Pair As KeyValuePair(Of String, Object) In m_Values
                     Dim Value As Object = Pair.Value
                     If TypeOf Value Is Color Then
@@ -211,7 +211,7 @@ Namespace Options
                     ElseIf TypeOf Value Is [Enum] Then
                         Value = CInt(Value)
                     End If
-                    Key.SetValue(Pair.Key, CStr(Value))
+                    RegKey.SetValue(Pair.Key, CStr(Value))
                 Next
             End Using
         End Sub
@@ -221,10 +221,10 @@ Namespace Options
         ''' convert are skipped.
         ''' </summary>
         Public Sub LoadFromRegistry(ByVal AppName As String)
-            Using Key As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\" & AppName & "\Options")
-                If Key Is Nothing Then Return
-                For Each ValueName As String In Key.GetValueNames()
-                    Dim sText As String = CStr(Key.GetValue(ValueName))
+            Using RegKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\" & AppName & "\Options")
+                If RegKey Is Nothing Then Return
+                For Each ValueName As String In RegKey.GetValueNames()
+                    Dim sText As String = CStr(RegKey.GetValue(ValueName))
                     Dim Value As Object = Nothing
                     Try
                         Select Case ValueName.Substring(0, Math.Max(0, ValueName.IndexOf("."c))).ToLowerInvariant()
