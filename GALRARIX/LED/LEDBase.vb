@@ -1,4 +1,3 @@
-Imports System.ComponentModel
 Imports System.Drawing.Drawing2D
 
 Namespace LED
@@ -90,17 +89,6 @@ Namespace LED
             End Set
         End Property
 
-        <Browsable(True), DesignerSerializationVisibility(DesignerSerializationVisibility.Visible)> _
-        Public Overrides Property Text() As String
-            Get
-                Return MyBase.Text
-            End Get
-            Set(ByVal value As String)
-                MyBase.Text = value
-                Invalidate()
-            End Set
-        End Property
-
         ''' <summary>
         ''' One character per digit cell, already aligned; a ":" stands for a separator cell.
         ''' </summary>
@@ -117,6 +105,12 @@ Namespace LED
 
         Protected Overrides Sub OnForeColorChanged(ByVal e As EventArgs)
             MyBase.OnForeColorChanged(e)
+            Invalidate()
+        End Sub
+
+        ''' <summary>Repaints when the text has changed; setting the same text again does not repaint.</summary>
+        Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+            MyBase.OnTextChanged(e)
             Invalidate()
         End Sub
 
