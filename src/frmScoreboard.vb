@@ -563,11 +563,18 @@ Partial Friend Class frmScoreboard
     End Sub
 
     ''' <summary>
+    ''' The LED element that the highlight of that screen is on; Nothing when none.
+    ''' </summary>
+    Private Function HighlightedElement(ByVal oScreen As Form) As Control
+        Return CType(oScreen.Controls("MyHighlight"), MD.Common.Highlight).Element
+    End Function
+
+    ''' <summary>
     ''' Moves the focus, and with it the highlight, to the next visible LED element of that screen.
     ''' </summary>
     Private Sub MoveHighlight(ByVal oScreen As Form, ByVal iStep As Integer)
         Dim oElements As List(Of Control) = m_sElementOrder.Select(Function(s) oScreen.Controls(s)).Where(Function(c) c.Visible).ToList()
-        Dim i As Integer = oElements.IndexOf(CType(oScreen.Controls("MyHighlight"), MD.Common.Highlight).Element)
+        Dim i As Integer = oElements.IndexOf(HighlightedElement(oScreen))
         If i < 0 Then
             i = If(iStep > 0, 0, oElements.Count - 1)
         Else
@@ -580,7 +587,7 @@ Partial Friend Class frmScoreboard
     ''' Adds iStep to the highlighted number, or iStep seconds to the highlighted time.
     ''' </summary>
     Private Sub ChangeHighlighted(ByVal oScreen As Form, ByVal iStep As Integer)
-        Dim oElement As Control = CType(oScreen.Controls("MyHighlight"), MD.Common.Highlight).Element
+        Dim oElement As Control = HighlightedElement(oScreen)
         If oElement Is Nothing Then Return
         If TypeOf oElement Is MD.LED.LEDNumber Then
             AddToNumber(CType(oElement, MD.LED.LEDNumber), iStep)
@@ -599,7 +606,7 @@ Partial Friend Class frmScoreboard
     ''' Sets the highlighted number to 0. A highlighted time stays as it is.
     ''' </summary>
     Private Sub ClearHighlighted(ByVal oScreen As Form)
-        Dim oNumber = TryCast(CType(oScreen.Controls("MyHighlight"), MD.Common.Highlight).Element, MD.LED.LEDNumber)
+        Dim oNumber = TryCast(HighlightedElement(oScreen), MD.LED.LEDNumber)
         If oNumber IsNot Nothing Then AddToNumber(oNumber, -oNumber.Value)
     End Sub
 
